@@ -1,0 +1,4 @@
+Namespace Cylaza.Mediware.CAS.Domain
+    Public Class IPProcRequestBLL
+    End Class
+End Namespace
