@@ -247,6 +247,7 @@ Public Class Casualty_CAProcedureBilling
             Else
                 _genfun.RunScript(Me, "ShowError('Warning', 'Patient id not valid');", True)
             End If
+            _genfun.RunScript(Me, "$('#HidCrLmtPntNo').val('" & Me.HidCrLmtPntNo.Value & "');", False)
 
             dtSchemeInfo = procbl.PatientScheme(ptno, dt)
             If dtSchemeInfo.Rows.Count > 0 Then
@@ -576,7 +577,7 @@ Public Class Casualty_CAProcedureBilling
                             CType(FooterContainerEditrow.FindControl("txtCopaymentAmount"), HtmlInputText).Value = FormatNumber(DirectCast(RptProcedReq.Items(Counter).FindControl("hidCoPAmt"), HtmlInputHidden).Value, Convert.ToInt32(decimalCount))
 
                             CType(FooterContainerEditrow.FindControl("txtDiscAuthority"), HtmlInputText).Value = DirectCast(RptProcedReq.Items(Counter).FindControl("hidDcAuth"), HtmlInputHidden).Value
-                            CType(FooterContainerEditrow.FindControl("hidFootDiscAuthorityCode"), HtmlInputHidden).Value = DirectCast(RptProcedReq.Items(Counter).FindControl("hidDcAuthCode"), HtmlInputHidden).Value
+                            CType(FooterContainerEditrow.FindControl("hidDiscAuthorityCode"), HtmlInputHidden).Value = DirectCast(RptProcedReq.Items(Counter).FindControl("hidDcAuthCode"), HtmlInputHidden).Value
 
                             itemslno = DirectCast(RptProcedReq.Items(Counter).FindControl("hidInsur"), HtmlInputHidden).Value.ToString
                             If DirectCast(RptProcedReq.Items(Counter).FindControl("hidInsur"), HtmlInputHidden).Value.Trim.ToUpper = "Y" Then
