@@ -149,7 +149,7 @@ CREATE TABLE bill_master (
     rpn_cash           numeric(12,3) NOT NULL DEFAULT 0,
     rpn_card           numeric(12,3) NOT NULL DEFAULT 0,
     rpn_cheque         numeric(12,3) NOT NULL DEFAULT 0,
-    rpc_cancel         char(1),
+    rpc_cancel         varchar(1) NOT NULL DEFAULT '',   -- C: cancelled
     rpc_osuser         varchar(10),
     UNIQUE (bl_code, rp_no)
 );
@@ -177,7 +177,7 @@ CREATE TABLE bill_detail (
     rpn_copaymentper   numeric(6,2) NOT NULL DEFAULT 0,
     rpn_copayment      numeric(12,3) NOT NULL DEFAULT 0,
     rpn_refund         numeric(12,3) NOT NULL DEFAULT 0,
-    rpc_cancel         char(1),
+    rpc_cancel         varchar(1) NOT NULL DEFAULT '',
     billed             char(1) NOT NULL DEFAULT 'N',   -- taken into a consolidated bill
     PRIMARY KEY (rpc_slno, rpc_cnt)
 );

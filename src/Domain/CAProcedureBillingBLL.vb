@@ -63,7 +63,7 @@ Namespace Cylaza.Mediware.CAS.Domain
             For Each i In items
                 DataAccess.Command(conn, "INSERT INTO bill_detail (rpc_slno, rpc_cnt, pd_code, do_code, da_code, rpd_date, rpc_cacr, rpc_code, bl_code, rpc_patient, rpc_scheme, mh_code, " &
                     "rpn_qty, rpn_rate, rpn_groamt, rpn_actual, rpn_disper, rpn_disamt, rpn_netamt, rpn_copaymentper, rpn_copayment, rpn_refund, rpc_cancel) " &
-                    "VALUES (@p0, @p1, @p2, NULLIF(@p3, ''), NULLIF(@p4, ''), @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15, @p16, @p17, @p18, @p19, @p20, @p21, NULLIF(@p22, ''))",
+                    "VALUES (@p0, @p1, @p2, NULLIF(@p3, ''), NULLIF(@p4, ''), @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14, @p15, @p16, @p17, @p18, @p19, @p20, @p21, @p22)",
                     slno, i.RPC_CNT, i.PD_CODE, i.DO_CODE, i.DA_CODE, i.RPD_DATE, i.RPC_CACR, i.RPC_CODE, i.BL_CODE, i.RPC_PATIENT, i.RPC_SCHEME, i.MH_CODE,
                     i.RPN_QTY, i.RPN_RATE, i.RPN_GROAMT, i.RPN_ACTUAL, i.RPN_DISPER, i.RPN_DISAMT, i.RPN_NETAMT, i.RPN_COPAYMENTPER, i.RPN_COPAYMENT, i.RPN_REFUND, i.RPC_CANCEL).ExecuteNonQuery()
             Next
@@ -97,7 +97,7 @@ Namespace Cylaza.Mediware.CAS.Domain
         ' Marks the bill and its rows cancelled; False when it was not there or already cancelled.
         Public Function CancelBills(bill As CAProcedureBillingDto) As Boolean
             Using conn = DataAccess.Open(), tx = conn.BeginTransaction()
-                If DataAccess.Command(conn, "UPDATE bill_master SET rpc_cancel = 'C', rpc_osuser = @p1 WHERE rpc_slno::text = @p0 AND rpc_cancel IS NULL", bill.RPC_SLNO, bill.RPC_OSUSER).ExecuteNonQuery() <> 1 Then Return False
+                If DataAccess.Command(conn, "UPDATE bill_master SET rpc_cancel = 'C', rpc_osuser = @p1 WHERE rpc_slno::text = @p0 AND rpc_cancel <> 'C'", bill.RPC_SLNO, bill.RPC_OSUSER).ExecuteNonQuery() <> 1 Then Return False
                 DataAccess.Command(conn, "UPDATE bill_detail SET rpc_cancel = 'C' WHERE rpc_slno::text = @p0", bill.RPC_SLNO).ExecuteNonQuery()
                 tx.Commit()
                 Return True
