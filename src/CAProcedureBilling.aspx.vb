@@ -210,6 +210,7 @@ Public Class Casualty_CAProcedureBilling
             hidScheme.Value = ""
             hidInsslno.Value = ""
             lblinsurname.InnerText = ""
+            CreditLimtMsg.InnerHtml = ""
             genfun.ConvertToDate(lblBillDate.InnerText, dt, "dd/MM/yyyy")
 
             Dim DocCode As String = "00"
