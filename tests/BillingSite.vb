@@ -43,7 +43,13 @@ Public Class BillingSite
     End Function
 
     ' A partial postback of the panel, caused by control (a button's name, or an __EVENTTARGET when eventTarget is set).
+    ' values are what the clerk typed: they stay in the fields as in the browser.
     Public Sub Post(panel As String, control As String, Optional values As Dictionary(Of String, String) = Nothing, Optional eventTarget As Boolean = False)
+        If values IsNot Nothing Then
+            For Each v In values
+                Fields(v.Key) = v.Value
+            Next
+        End If
         Dim form As New Dictionary(Of String, String)(Fields)
         form("__EVENTTARGET") = If(eventTarget, control, "")
         form("ScriptManager1") = panel & "|" & control
@@ -54,17 +60,42 @@ Public Class BillingSite
         ElseIf Not eventTarget Then
             form(control) = "x"
         End If
-        If values IsNot Nothing Then
-            For Each v In values
-                form(v.Key) = v.Value
-            Next
-        End If
         MergeDelta(Request(Page, form, True))
     End Sub
 
     Public Sub LoadPatient(ptNo As String)
         Post("UpdatePanel1", "btSearch", New Dictionary(Of String, String) From {{"txtPatientID", ptNo}}, True)
     End Sub
+
+    ' Presses Save; answers what the page kept in hidPrintBill (the saved bill's serial).
+    Public Function Save() As String
+        Post("UpdatePanel1", "btSave", Nothing, True)
+        Return Fields("hidPrintBill")
+    End Function
+
+    ' A new bill for the patient with one procedure row.
+    Public Function SaveBill(ptNo As String) As String
+        Post("UpdatePanel1", "btCancel")
+        LoadPatient(ptNo)
+        AddRow("SUTURING", "PR02", "DR. BEENA MATHEW", "D02", 1, 400)
+        Return Save()
+    End Function
+
+    ' Lists the counter's bills of the day (dd/MM/yyyy) in the search panel.
+    Public Sub ShowBills(day As String, Optional ptNo As String = "", Optional billNo As String = "")
+        Post("Updatepanel2", "btnShow", New Dictionary(Of String, String) From {{"txtDate", day}, {"txtId", ptNo}, {"txtBillno", billNo}})
+    End Sub
+
+    ' Loads a bill as a click on its row does.
+    Public Sub LoadBill(slno As String)
+        Post("Updatepanel2", "btnLoad", New Dictionary(Of String, String) From {{"hidBillSlno", slno}, {"hidBillDate", Today}})
+    End Sub
+
+    Public Shared ReadOnly Property Today As String
+        Get
+            Return Date.Today.ToString("dd/MM/yyyy")
+        End Get
+    End Property
 
     ' Fills the grid's footer as the pickers and the amount script do, then presses OK.
     Public Sub AddRow(procedure As String, procedureCode As String, doctor As String, doctorCode As String, units As Decimal, rate As Decimal,
