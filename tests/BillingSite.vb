@@ -12,6 +12,7 @@ Public Class BillingSite
     Public Const Page As String = "/Casualty/CAProcedureBilling.aspx"
     Private ReadOnly cookies As New CookieContainer
     Public Fields As New Dictionary(Of String, String)
+    Private ReadOnly panelNames As New Dictionary(Of String, List(Of String))
     Public Html As String
     Public LastPath As String
 
@@ -170,7 +171,7 @@ Public Class BillingSite
     End Function
 
     ' Takes the hidden fields and the refreshed panels of a delta response; a panel's fields replace
-    ' all earlier fields of the same naming containers (grid rows come and go).
+    ' the panel's earlier fields and all of the same naming containers (grid rows come and go).
     Private Sub MergeDelta(delta As String)
         Dim i = 0
         While i < delta.Length
@@ -183,9 +184,11 @@ Public Class BillingSite
             If kind = "updatePanel" Then
                 Dim panelFields = ReadFields(content)
                 Dim containers = panelFields.Keys.Where(Function(k) k.Contains("$")).Select(Function(k) k.Split("$"c)(0)).Distinct().ToList()
-                For Each k In Fields.Keys.Where(Function(f) f.Contains("$") AndAlso containers.Contains(f.Split("$"c)(0))).ToList()
+                For Each k In Fields.Keys.Where(Function(f) f.Contains("$") AndAlso containers.Contains(f.Split("$"c)(0)) OrElse
+                                                    panelNames.ContainsKey(id) AndAlso panelNames(id).Contains(f)).ToList()
                     Fields.Remove(k)
                 Next
+                panelNames(id) = panelFields.Keys.ToList()
                 For Each f In panelFields
                     Fields(f.Key) = f.Value
                 Next
