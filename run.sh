@@ -17,24 +17,30 @@ as_pg() { if [ "$(id -u)" = 0 ]; then runuser -u postgres -- "$@"; else "$@"; fi
 stop() {
     [ -f "$RUN/nginx.pid" ] && nginx -p "$RUN" -c "$RUN/nginx.conf" -s stop 2>/dev/null || true
     [ -n "${FCGI_PID:-}" ] && kill "$FCGI_PID" 2>/dev/null || true
-    [ -f "$RUN/pg/postmaster.pid" ] && as_pg "$PGBIN/pg_ctl" -D "$RUN/pg" -m fast stop >/dev/null || true
+    [ -f "${PGDIR:-/nonexistent}/postmaster.pid" ] && as_pg "$PGBIN/pg_ctl" -D "$PGDIR" -m fast stop >/dev/null || true
+    [ -n "${PGDIR:-}" ] && rm -rf "$PGDIR" || true
 }
 trap stop EXIT
 trap 'exit 130' INT TERM
 
-dotnet build "$ROOT/src/App.vbproj" -nologo -v:q -clp:ErrorsOnly
+# The tests build App.dll too: build them before the site starts (the site stops when bin/ changes).
+PROJECT=src/App.vbproj
+[ "${1:-}" = test ] && PROJECT=tests/Tests.vbproj
+dotnet build "$ROOT/$PROJECT" -nologo -v:q -clp:ErrorsOnly
 
-stop
-rm -rf "$RUN" && mkdir -p "$RUN/pg"
-[ "$(id -u)" = 0 ] && chown postgres "$RUN" "$RUN/pg"
-as_pg "$PGBIN/initdb" -D "$RUN/pg" -U billing --auth=trust >/dev/null
-as_pg "$PGBIN/pg_ctl" -D "$RUN/pg" -l "$RUN/postgres.log" -o "-k $RUN -h 127.0.0.1 -p $DB_PORT" -w start >/dev/null
+rm -rf "$RUN" && mkdir -p "$RUN"
+# PostgreSQL's own cluster, in a folder its user can reach (as root the server runs as postgres).
+PGDIR=$(mktemp -d /tmp/casualty-billing-pg.XXXXXX)
+[ "$(id -u)" = 0 ] && chown postgres "$PGDIR"
+as_pg "$PGBIN/initdb" -D "$PGDIR" -U billing --auth=trust >/dev/null
+as_pg "$PGBIN/pg_ctl" -D "$PGDIR" -l "$PGDIR/postgres.log" -o "-k $PGDIR -h 127.0.0.1 -p $DB_PORT" -w start >/dev/null
 psql -q -h 127.0.0.1 -p "$DB_PORT" -U billing -d postgres -c "CREATE DATABASE billing"
 psql -q -v ON_ERROR_STOP=1 -h 127.0.0.1 -p "$DB_PORT" -U billing -d billing -f "$ROOT/db/schema.sql" -f "$ROOT/stubs/masterdata.sql"
 
 (cd "$ROOT/site" && exec fastcgi-mono-server4 /applications=/:"$ROOT/site/" /socket=tcp:127.0.0.1:"$FCGI_PORT" >"$RUN/fastcgi.log" 2>&1) &
 FCGI_PID=$!
 cat >"$RUN/nginx.conf" <<CONF
+$([ "$(id -u)" = 0 ] && echo "user root;")
 pid $RUN/nginx.pid;
 error_log $RUN/nginx-error.log;
 events {}
@@ -67,7 +73,7 @@ done
 
 if [ "${1:-}" = test ]; then
     set +e
-    dotnet test "$ROOT/tests/Tests.vbproj" -nologo 2>&1 | tee "$RUN/test.log"
+    dotnet test "$ROOT/tests/Tests.vbproj" --no-build -nologo 2>&1 | tee "$RUN/test.log"
     code=${PIPESTATUS[0]}
     passed=$(sed -n 's/.*Passed: *\([0-9]*\).*/\1/p' "$RUN/test.log" | tail -1)
     failed=$(sed -n 's/.*Failed: *\([0-9]*\),.*/\1/p' "$RUN/test.log" | tail -1)
