@@ -1,8 +1,3 @@
-Imports System.Web
-Imports System.Web.Script.Serialization
-Imports System.Web.SessionState
-Imports Cylaza.Mediware.CAS.Domain
-
 Namespace Cylaza.Mediware.CAS
     ' JSON for the page's pickers: ?kind=procedure|doctor|authority&term=...&scheme=...
     ' answers [{code, name, rate}] from the same lookups the page checks with.

@@ -1,8 +1,3 @@
-Imports System.Globalization
-Imports System.IO
-Imports System.Web
-Imports System.Web.UI
-
 Namespace Cylaza.Mediware.CAS
     ' Helpers every page of the hospital system shares.
     Public Class GenFunction

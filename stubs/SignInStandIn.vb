@@ -1,6 +1,3 @@
-Imports System.Web
-Imports System.Web.SessionState
-
 ' STAND-IN for the hospital system's sign-in, which is not part of this project: no password logic.
 ' It takes the hospital code, the counter code and the user code, keeps them in the session
 ' as the rest of the system does, and opens the billing page.

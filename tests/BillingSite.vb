@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Net
-Imports System.Text
-Imports System.Text.RegularExpressions
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' Drives the billing page over HTTP as the browser does: the form's fields come from the last response,

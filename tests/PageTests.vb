@@ -1,5 +1,3 @@
-Imports System.Net
-
 ' Opening the page: sign-in, the bill number shown, the page's own files.
 Public Class PageTests
     <Fact>

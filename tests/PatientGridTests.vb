@@ -1,5 +1,3 @@
-Imports Cylaza.Mediware.CAS.Domain
-
 ' Loading a patient and building the procedure grid.
 Public Class PatientGridTests
     <Fact>

@@ -1,5 +1,3 @@
-Imports Cylaza.Mediware.CAS.SqlDataLayer
-
 Namespace Cylaza.Mediware.CAS.Domain
     Public Class CADoctorBLL
         ' Doctors (A) with their department (d) that meet the caller's condition.

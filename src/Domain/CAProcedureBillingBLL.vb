@@ -1,8 +1,3 @@
-Imports System.Web
-Imports Npgsql
-Imports Cylaza.Mediware.CAS.Core
-Imports Cylaza.Mediware.CAS.SqlDataLayer
-
 Namespace Cylaza.Mediware.CAS.Domain
     Public Class CAProcedureBillingBLL
         Private Const MasterColumns As String = "bl_code, rpc_cacr, rpc_type, rpc_ent, pt_no, sa_code, ptc_ptname, do_code, rpd_date, cn_code, mh_code, us_code, " &

@@ -1,5 +1,3 @@
-Imports Cylaza.Mediware.CAS.SqlDataLayer
-
 Namespace Cylaza.Mediware.CAS.Domain
     Public Class CAProceduresBLL
         ' "Y" when the number is a registered patient, else "N".

@@ -1,5 +1,3 @@
-Imports Cylaza.Mediware.CAS.SqlDataLayer
-
 Namespace Cylaza.Mediware.CAS.Domain
     Public Class NSPatientSearchBLL
         ' The text shown for the holder's discount balance: Nothing without a limit, "0" when nothing is left.

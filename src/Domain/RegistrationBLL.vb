@@ -1,5 +1,3 @@
-Imports Cylaza.Mediware.CAS.SqlDataLayer
-
 Namespace Cylaza.Mediware.CAS.Domain
     Public Class RegistrationBLL
         ' How many registered patients have this number: "0" when none.

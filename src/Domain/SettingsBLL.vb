@@ -1,7 +1,3 @@
-Imports System.Web
-Imports Cylaza.Mediware.CAS.Core
-Imports Cylaza.Mediware.CAS.SqlDataLayer
-
 Namespace Cylaza.Mediware.CAS.Domain
     Public Class SettingsBLL
         ' The financial year runs April to March and is named by its two years, e.g. "2627".

@@ -1,6 +1,3 @@
-Imports System.Configuration
-Imports Npgsql
-
 Namespace Cylaza.Mediware.CAS.SqlDataLayer
     ' Runs SQL on the billing database (connection string "Billing"); values go in as @p0, @p1, ...
     Public Class DataAccess
