@@ -20,15 +20,12 @@ Public Class PageTests
         Assert.Equal("/Login.aspx", site.LastPath)
     End Sub
 
-    <Theory>
-    <InlineData("/Scripts/casualty.js")>
-    <InlineData("/javascript/jquery/jquery.min.js")>
-    <InlineData("/javascript/jquery-ui/jquery-ui.min.js")>
-    <InlineData("/Img/OK.png")>
-    <InlineData("/Img/Umbrella.png")>
-    Public Sub The_page_s_scripts_and_icons_load(path As String)
+    <Fact>
+    Public Sub The_page_s_scripts_and_icons_load()
         Using client As New WebClient
-            Assert.NotEmpty(client.DownloadData(BillingSite.SiteUrl & path))
+            For Each path In {"/Scripts/casualty.js", "/javascript/jquery/jquery.min.js", "/javascript/jquery-ui/jquery-ui.min.js", "/Img/OK.png", "/Img/Clear.png", "/Img/Edit.png", "/Img/Umbrella.png"}
+                Assert.NotEmpty(client.DownloadData(BillingSite.SiteUrl & path))
+            Next
         End Using
     End Sub
 End Class
