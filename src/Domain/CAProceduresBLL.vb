@@ -2,7 +2,7 @@ Namespace Cylaza.Mediware.CAS.Domain
     Public Class CAProceduresBLL
         ' "Y" when the number is a registered patient, else "N".
         Public Function GetRPCPatient(ptNo As String) As String
-            Return If(CInt(DataAccess.GetValue("SELECT count(*) FROM patient WHERE pt_no = @p0", ptNo)) > 0, "Y", "N")
+            Return If(New RegistrationBLL().CheckValidOpNumber(ptNo) <> "0", "Y", "N")
         End Function
 
         ' The counter's billing code.

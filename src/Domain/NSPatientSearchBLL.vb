@@ -2,7 +2,7 @@ Namespace Cylaza.Mediware.CAS.Domain
     Public Class NSPatientSearchBLL
         ' The text shown for the holder's discount balance: Nothing without a limit, "0" when nothing is left.
         Public Function GetAvailableDIscountBalance(crLimitPtNo As String) As String
-            Dim table = DataAccess.GetTable("SELECT dln_limit - dln_used AS balance, dld_validto FROM disc_limit WHERE pt_no = @p0", crLimitPtNo)
+            Dim table = New NSPatientSearchDAL().DiscountLimit(crLimitPtNo)
             If table.Rows.Count = 0 Then Return Nothing
             Dim balance = CDec(table.Rows(0)("balance"))
             If balance <= 0 Then Return "0"
