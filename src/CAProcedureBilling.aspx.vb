@@ -1051,6 +1051,10 @@ Public Class Casualty_CAProcedureBilling
             Me.GenerateBillNo()
             _genfun.RunScript(Me, "$('#lblCancelled').hide();", False)
             btnDelete.Enabled = False
+            btSave.Enabled = True
+            hidRPNO.Value = ""
+            hidRPSLNO.Value = ""
+            hidBillSlno.Value = ""
         Catch ex As Exception
             _genfun.AddToLogFile("Method : " & Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & _
                                                    " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")

@@ -26,6 +26,11 @@ Public Class FindCancelTests
         Assert.Contains("$('#lblCancelled').show();", site.Html)
         Assert.Matches("disabled=""disabled""[^>]*id=""btSave""", site.Html)
         Assert.Matches("disabled=""disabled""[^>]*id=""btnDelete""", site.Html)
+
+        Dim fresh = site.SaveBill("P0001")
+        Assert.NotEqual(slno, fresh)
+        Assert.DoesNotMatch("disabled=""disabled""[^>]*id=""btSave""", site.Html)
+        Assert.Equal("", Value("SELECT rpc_cancel FROM bill_master WHERE rpc_slno::text = @p0", fresh))
     End Sub
 
     <Fact>
@@ -75,15 +80,25 @@ Public Class FindCancelTests
     End Sub
 
     <Fact>
-    Public Sub Clear_empties_grid_totals_and_doctor_and_shows_the_next_number()
+    Public Sub Clear_empties_grid_totals_and_doctor_and_starts_a_new_bill()
         Dim site = BillingSite.SignIn()
-        site.LoadPatient("P0001")
-        site.AddRow("DRESSING SMALL", "PR01", "DR. ANIL KUMAR", "D01", 1, 150)
+        Dim loaded = site.SaveBill("P0001")
+        site.LoadBill(loaded)
         site.Post("UpdatePanel1", "btCancel")
         Assert.Empty(site.Column("hidPrclist"))
         Assert.Equal("0.00", site.Text("lblNet"))
         Assert.Equal("", site.Fields("txtDoctor"))
         Assert.Equal("", site.Text("lblinsurname"))
-        Assert.Contains("SetBillNo('" & NextBillNo() & "')", site.Html)
+        Dim number = NextBillNo()
+        Assert.Contains("SetBillNo('" & number & "')", site.Html)
+
+        site.LoadPatient("P0001")
+        site.AddRow("NEBULIZATION", "PR03", "DR. ANIL KUMAR", "D01", 2, 120)
+        Dim saved = site.Save()
+        Assert.NotEqual(loaded, saved)
+        Assert.Equal(number, Value("SELECT rp_no FROM bill_master WHERE rpc_slno::text = @p0", saved))
+        Assert.Equal("PR02", Value("SELECT string_agg(pd_code, ',') FROM bill_detail WHERE rpc_slno::text = @p0", loaded))
+        site.Post("UpdatePanel1", "btnDelete")
+        Assert.Equal("", Value("SELECT rpc_cancel FROM bill_master WHERE rpc_slno::text = @p0", loaded))
     End Sub
 End Class
