@@ -92,10 +92,10 @@ function checkvalid() {
     return amount('txtDiscPercentage') > 0;
 }
 
-// Loads the patient whose number was entered (Enter or leaving the field).
-function searchPatient() {
+// Loads the patient whose number was entered: always on Enter, on leaving the field only a number not yet loaded.
+function searchPatient(e) {
     var box = $('#txtPatientID');
-    if (box.val() === box.data('searched')) return;
+    if (e.type === 'change' && box.val() === box.data('searched')) return;
     box.data('searched', box.val());
     $('#txtId').val(box.val());
     $('#btSearch').click();
@@ -106,7 +106,7 @@ function pageLoad() {
     DrawPicker();
     patientinfo();
     $('#txtPatientID').off('.patient').on('keydown.patient', function (e) {
-        if (e.which === 13) { e.preventDefault(); searchPatient(); }
+        if (e.which === 13) { e.preventDefault(); searchPatient(e); }
     }).on('change.patient', searchPatient);
     $('#txtDate').prop('readonly', true).datepicker({ dateFormat: 'dd/mm/yy' });
     $('#tblBills tbody tr').off('click').on('click', function () {
