@@ -115,7 +115,7 @@ Public Class PatientGridTests
         Execute("INSERT INTO disc_limit VALUES ('TB01', 250, 40, current_date + 10), ('TB02', 100, 100, current_date + 10) ON CONFLICT (pt_no) DO UPDATE SET dln_limit = excluded.dln_limit, dln_used = excluded.dln_used")
         Dim bll As New NSPatientSearchBLL
         Assert.Equal("Discount balance: 210.00 (valid till " & Date.Today.AddDays(10).ToString("dd/MM/yyyy") & ")", bll.GetAvailableDIscountBalance("TB01"))
-        Assert.Equal("0", bll.GetAvailableDIscountBalance("TB02"))
+        Assert.Equal("Discount balance: 0.00 (valid till " & Date.Today.AddDays(10).ToString("dd/MM/yyyy") & ")", bll.GetAvailableDIscountBalance("TB02"))
         Assert.Null(bll.GetAvailableDIscountBalance("P0001"))
     End Sub
 End Class

@@ -97,6 +97,19 @@ Public Class SaveTests
         site.AddRow("DRESSING SMALL", "PR01", "DR. ANIL KUMAR", "D01", 1, 150, 10, "CHIEF ACCOUNTANT", "DA2")
         site.Save()
         Assert.Equal({"Warning: Discount Limit Date is less than Current Date"}, site.Messages())
+
+        Dim lastNo = NextBillNo()
+        site.Post("UpdatePanel1", "btCancel")
+        site.LoadPatient("P0003")
+        Assert.Contains("$('#CreditLimtMsg').html('Discount balance: 0.00", site.Html)
+        site.AddRow("SUTURING", "PR02", "DR. ANIL KUMAR", "D01", 1, 400, 10, "CHIEF ACCOUNTANT", "DA2")
+        site.Save()
+        Assert.Equal({"Warning: Discount Limit has Already Reached for the Patient"}, site.Messages())
+        Assert.Equal(lastNo, NextBillNo())
+        site.Post("UpdatePanel1", site.RowControl("1", "imgDelete"))
+        site.AddRow("SUTURING", "PR02", "DR. ANIL KUMAR", "D01", 1, 400)
+        site.Save()
+        Assert.Contains("Info: Data saved successfully", site.Messages())
     End Sub
 
     <Fact>
