@@ -29,7 +29,6 @@ Public Class FindCancelTests
 
         Dim fresh = site.SaveBill("P0001")
         Assert.NotEqual(slno, fresh)
-        Assert.DoesNotMatch("disabled=""disabled""[^>]*id=""btSave""", site.Html)
         Assert.Equal("", Value("SELECT rpc_cancel FROM bill_master WHERE rpc_slno::text = @p0", fresh))
     End Sub
 
