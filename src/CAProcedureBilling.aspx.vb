@@ -120,6 +120,7 @@ Public Class Casualty_CAProcedureBilling
 
         If Not IsPostBack Then
             Dim Settings As New HospitalSettingsDto
+            Settings = objsettingsbll.GetHospitalSettings
             FinYr = objsettingsbll.GetFinancialYear(DateTime.Now)
             Me.FillRepeater()
             lblBillDate.InnerText = DateTime.Now.ToString("dd/MM/yyyy")
