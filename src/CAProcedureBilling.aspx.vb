@@ -385,14 +385,14 @@ Public Class Casualty_CAProcedureBilling
                         docsql = docsql + " AND d.dp_code='" & deptcode.Replace("'", "''") & "' "
                     End If
                     docsql = docsql + " AND A.doc_status='Y'"
-                    dct_table = dcr_dal.GetDoctors(docsql)
-                    If dct_table.Rows.Count <= 0 Then
-                        mkform.RunScript(Me, "ShowError('Warning', 'Please select valid Doctor');", True)
-                        mkform.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').val('');", True)
-                        mkform.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').focus();", True)
-                        mkform.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').keyup();", True)
-                        Exit Sub
-                    End If
+                End If
+                dct_table = dcr_dal.GetDoctors(docsql)
+                If dct_table.Rows.Count <= 0 Then
+                    mkform.RunScript(Me, "ShowError('Warning', 'Please select valid Doctor');", True)
+                    mkform.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').val('');", True)
+                    mkform.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').focus();", True)
+                    mkform.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').keyup();", True)
+                    Exit Sub
                 End If
 
                 If (CType(FooterContainer.FindControl("txtUnits"), HtmlInputText).Value = "0.00") Then
@@ -809,14 +809,14 @@ Public Class Casualty_CAProcedureBilling
                         doctorsql = doctorsql + " AND d.dp_code='" & deptcode.Replace("'", "''") & "' "
                     End If
                     doctorsql = doctorsql + " AND A.doc_status='Y'"
-                    dct_table = dcr_dal.GetDoctors(doctorsql)
-                    If dct_table.Rows.Count <= 0 Then
-                        .RunScript(Me, "ShowError('Warning', 'Please select valid Doctor');", True)
-                        .RunScript(Me, "$('#txtDoctor').val('');", True)
-                        .RunScript(Me, "$('#txtDoctor').focus();", True)
-                        .RunScript(Me, "$('#txtDoctor').keyup();", True)
-                        Exit Sub
-                    End If
+                End If
+                dct_table = dcr_dal.GetDoctors(doctorsql)
+                If dct_table.Rows.Count <= 0 Then
+                    .RunScript(Me, "ShowError('Warning', 'Please select valid Doctor');", True)
+                    .RunScript(Me, "$('#txtDoctor').val('');", True)
+                    .RunScript(Me, "$('#txtDoctor').focus();", True)
+                    .RunScript(Me, "$('#txtDoctor').keyup();", True)
+                    Exit Sub
                 End If
 
                 .ConvertToDate(lblBillDate.InnerText, formDate, "dd/MM/yyyy")
