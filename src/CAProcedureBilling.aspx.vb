@@ -1007,6 +1007,7 @@ Public Class Casualty_CAProcedureBilling
         Catch ex As Exception
             genFun.AddToLogFile("Method : " & Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & _
                                                    " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            genFun.RunScript(Me, "ShowError('Warning','Error while saving the bill');", False)
         End Try
     End Sub
 
