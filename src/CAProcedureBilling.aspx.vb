@@ -1263,6 +1263,9 @@ Public Class Casualty_CAProcedureBilling
                             Exit Sub
                         End If
                     End If
+                Else
+                    genFun.RunScript(Me, "ShowError('Warning','Please load the bill to cancel');", False)
+                    Exit Sub
                 End If
             End If
             dt = proced.GetCollPrint(Session("CACounterCode"))
