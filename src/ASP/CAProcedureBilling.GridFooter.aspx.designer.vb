@@ -11,29 +11,24 @@ Partial Public Class casualty_caprocedurebilling_aspx
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control75() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidFootRate"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control76() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidRate"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control77() As HtmlInputText
-        Dim result As HtmlInputText
         Dim ctrl As New HtmlInputText()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
@@ -43,35 +38,29 @@ Partial Public Class casualty_caprocedurebilling_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return numericOnly(event);")
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "input_allocate4")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; text-align: right;")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control78() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidFootDiscPercentage"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control79() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidDiscPercentage"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control80() As HtmlInputText
-        Dim result As HtmlInputText
         Dim ctrl As New HtmlInputText()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
@@ -80,35 +69,29 @@ Partial Public Class casualty_caprocedurebilling_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "input_allocate4")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; text-align: right;")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control81() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidFootDiscAmount"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control82() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidDiscAmount"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control83() As HtmlInputText
-        Dim result As HtmlInputText
         Dim ctrl As New HtmlInputText()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
@@ -116,35 +99,29 @@ Partial Public Class casualty_caprocedurebilling_aspx
         ctrl.Value = "0.00"
         CType(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; text-align: right;")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control84() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidFootNetAmount"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control85() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidNetAmount"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control86() As HtmlInputText
-        Dim result As HtmlInputText
         Dim ctrl As New HtmlInputText()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
@@ -154,35 +131,29 @@ Partial Public Class casualty_caprocedurebilling_aspx
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "input_allocate4")
         CType(ctrl, IAttributeAccessor).SetAttribute("onkeypress", "return numericOnly(event);")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; text-align: right;")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control87() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidFootCoPaymentPerc"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control88() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidCoPaymentPerc"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control89() As HtmlInputText
-        Dim result As HtmlInputText
         Dim ctrl As New HtmlInputText()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
@@ -190,35 +161,29 @@ Partial Public Class casualty_caprocedurebilling_aspx
         ctrl.Value = "0.00"
         CType(ctrl, IAttributeAccessor).SetAttribute("readonly", "readonly")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; text-align: right;")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control90() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidFootCopaymentAmount"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control91() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidCopaymentAmount"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control92() As HtmlInputText
-        Dim result As HtmlInputText
         Dim ctrl As New HtmlInputText()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "text")
@@ -227,102 +192,84 @@ Partial Public Class casualty_caprocedurebilling_aspx
         ctrl.Value = ""
         CType(ctrl, IAttributeAccessor).SetAttribute("class", "input_allocate4")
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%;")
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control93() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidtxtFootDiscAuthority"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control94() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidFootDiscAuthority"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control95() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidDiscAuthorityCode"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control96() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidFootDiscAuthorityCode"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control97() As CheckBox
-        Dim result As CheckBox
         Dim ctrl As New CheckBox()
         ctrl.TemplateControl = Me
         ctrl.ApplyStyleSheetSkin(Me)
         ctrl.ID = "chkInsured"
         ctrl.Checked = False
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control98() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidFootInsured"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control99() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidInsured"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control100() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hidFootItemSlno"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control101() As ImageButton
-        Dim result As ImageButton
         Dim ctrl As New ImageButton()
         ctrl.TemplateControl = Me
         ctrl.ApplyStyleSheetSkin(Me)
@@ -332,13 +279,11 @@ Partial Public Class casualty_caprocedurebilling_aspx
         ctrl.CssClass = "NewButton"
         ctrl.ID = "imgAdd"
         ctrl.ToolTip = "Add Item"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControl__control102() As ImageButton
-        Dim result As ImageButton
         Dim ctrl As New ImageButton()
         ctrl.TemplateControl = Me
         ctrl.ApplyStyleSheetSkin(Me)
@@ -348,8 +293,7 @@ Partial Public Class casualty_caprocedurebilling_aspx
         ctrl.CssClass = "NewButton"
         ctrl.ID = "ImageButton4"
         ctrl.ToolTip = "Clear"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
@@ -504,7 +448,6 @@ Partial Public Class casualty_caprocedurebilling_aspx
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControlRptProcedReq() As Repeater
-        Dim result As Repeater
         Dim ctrl As New Repeater()
         RptProcedReq = ctrl
         ctrl.HeaderTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control8))
@@ -512,13 +455,11 @@ Partial Public Class casualty_caprocedurebilling_aspx
         ctrl.FooterTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf __BuildControl__control62))
         ctrl.ID = "RptProcedReq"
         ctrl.Visible = True
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControlBillingGridDiv() As HtmlGenericControl
-        Dim result As HtmlGenericControl
         Dim ctrl As New HtmlGenericControl("div")
         BillingGridDiv = ctrl
         ctrl.TemplateControl = Me
@@ -530,20 +471,17 @@ Partial Public Class casualty_caprocedurebilling_aspx
         repeater = __BuildControlRptProcedReq()
         parser.AddParsedSubObject(repeater)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    "))
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 
     <DebuggerNonUserCode()> _
     Private Function __BuildControlhdnChanged() As HtmlInputHidden
-        Dim result As HtmlInputHidden
         Dim ctrl As New HtmlInputHidden()
         hdnChanged = ctrl
         ctrl.TemplateControl = Me
         CType(ctrl, IAttributeAccessor).SetAttribute("type", "hidden")
         ctrl.ID = "hdnChanged"
-        result = ctrl
-        Return result
+        Return ctrl
     End Function
 End Class
 End Namespace
