@@ -229,7 +229,7 @@ Partial Public Class casualty_caprocedurebilling_aspx
     Private Function __BuildControl__control36() As System.Web.UI.HtmlControls.HtmlTableCell
         Dim ctrl As New System.Web.UI.HtmlControls.HtmlTableCell("td")
         CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 5%; display: none;")
-        Dim parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
+        Dim parser As System.Web.UI.IParserAccessor = ctrl
         parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
         Dim child As System.Web.UI.HtmlControls.HtmlInputHidden = Me.__BuildControl__control37
         parser.AddParsedSubObject(child)
@@ -342,7 +342,7 @@ Partial Public Class casualty_caprocedurebilling_aspx
         Dim ctrl As New System.Web.UI.HtmlControls.HtmlTableCell("td")
         CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "")
         CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 1%; text-align: center;")
-        Dim parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
+        Dim parser As System.Web.UI.IParserAccessor = ctrl
         parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
         Dim child As System.Web.UI.WebControls.ImageButton = Me.__BuildControl__control59
         parser.AddParsedSubObject(child)
@@ -396,7 +396,7 @@ Partial Public Class casualty_caprocedurebilling_aspx
         Dim ctrl As New System.Web.UI.HtmlControls.HtmlTableCell("td")
         CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("class", "")
         CType(ctrl, System.Web.UI.IAttributeAccessor).SetAttribute("style", "width: 1%; text-align: center;")
-        Dim parser As System.Web.UI.IParserAccessor = CType(ctrl, System.Web.UI.IParserAccessor)
+        Dim parser As System.Web.UI.IParserAccessor = ctrl
         parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                        "))
         Dim child As System.Web.UI.WebControls.ImageButton = Me.__BuildControl__control61
         parser.AddParsedSubObject(child)
@@ -467,7 +467,7 @@ Partial Public Class casualty_caprocedurebilling_aspx
     '''</remarks>
     <System.Diagnostics.DebuggerNonUserCodeAttribute()> _
     Private Sub __BuildControl__control9(ByVal __ctrl As System.Web.UI.Control)
-        Dim parser As System.Web.UI.IParserAccessor = CType(__ctrl, System.Web.UI.IParserAccessor)
+        Dim parser As System.Web.UI.IParserAccessor = __ctrl
         parser.AddParsedSubObject(New System.Web.UI.LiteralControl(Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "                                "))
         Dim child As System.Web.UI.HtmlControls.HtmlTableRow = Me.__BuildControl__control10
         parser.AddParsedSubObject(child)
