@@ -303,7 +303,7 @@ Public Class Casualty_CAProcedureBilling
             Dim remarks As String
             Dim Edited As Integer = 0
             Dim totalRecordsLessOne As Integer
-            Dim mkform As New GenFunction
+            Dim genFun As New GenFunction
             Dim slno As Integer = 0
             Dim Insured As String
             Dim dcr_dal As New Domain.CADoctorBLL
@@ -347,28 +347,28 @@ Public Class Casualty_CAProcedureBilling
             prctbl.Columns.Add("BMC_CNT")
             prctbl.Columns.Add("PrevDiscAmount")
 
-            mkform.RunScript(Me, "DrawPicker();", False)
+            genFun.RunScript(Me, "DrawPicker();", False)
 
             If (CommandName = "AddRow") Then
                 'Control to Add
                 Dim FooterContainer As Control = RptProcedReq.Controls(RptProcedReq.Controls.Count - 1).Controls(0)
                 If (CType(FooterContainer.FindControl("TxtProcedurelist"), HtmlInputText).Value = "") Then
-                    mkform.RunScript(Me, "ShowError('Warning','Procedure name cannot be blank');", False)
+                    genFun.RunScript(Me, "ShowError('Warning','Procedure name cannot be blank');", False)
                     CType(FooterContainer.FindControl("TxtProcedurelist"), HtmlInputText).Focus()
                     Return
                 End If
                 procedureNAme = CType(FooterContainer.FindControl("TxtProcedurelist"), HtmlInputText).Value
                 RptDataTable = PRocedureDAL.CA_GetProcedure(HttpContext.Current.Session("HoCode").ToString, Me.hidScheme.Value, procedureNAme)
                 If RptDataTable.Rows.Count <= 0 Then
-                    mkform.RunScript(Me, "ShowError('Warning', 'Please select valid procedure');", True)
-                    mkform.RunScript(Me, "$('#RptProcedReq_TxtProcedurelist').val('');", True)
-                    mkform.RunScript(Me, "$('#RptProcedReq_TxtProcedurelist').focus();", True)
-                    mkform.RunScript(Me, "$('#RptProcedReq_TxtProcedurelist').keyup();", True)
+                    genFun.RunScript(Me, "ShowError('Warning', 'Please select valid procedure');", True)
+                    genFun.RunScript(Me, "$('#RptProcedReq_TxtProcedurelist').val('');", True)
+                    genFun.RunScript(Me, "$('#RptProcedReq_TxtProcedurelist').focus();", True)
+                    genFun.RunScript(Me, "$('#RptProcedReq_TxtProcedurelist').keyup();", True)
                     Exit Sub
                 End If
 
                 If (CType(FooterContainer.FindControl("txtDoctorlist"), HtmlInputText).Value = "") Then
-                    mkform.RunScript(Me, "ShowError('Warning','Doctor name cannot be blank');", False)
+                    genFun.RunScript(Me, "ShowError('Warning','Doctor name cannot be blank');", False)
                     CType(FooterContainer.FindControl("txtDoctorlist"), HtmlInputText).Focus()
                     Return
                 End If
@@ -388,35 +388,35 @@ Public Class Casualty_CAProcedureBilling
                 End If
                 dct_table = dcr_dal.GetDoctors(docsql)
                 If dct_table.Rows.Count <= 0 Then
-                    mkform.RunScript(Me, "ShowError('Warning', 'Please select valid Doctor');", True)
-                    mkform.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').val('');", True)
-                    mkform.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').focus();", True)
-                    mkform.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').keyup();", True)
+                    genFun.RunScript(Me, "ShowError('Warning', 'Please select valid Doctor');", True)
+                    genFun.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').val('');", True)
+                    genFun.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').focus();", True)
+                    genFun.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').keyup();", True)
                     Exit Sub
                 End If
 
                 If (CType(FooterContainer.FindControl("txtUnits"), HtmlInputText).Value = "0.00") Then
-                    mkform.RunScript(Me, "ShowError('Warning','Unit cannot be 0.00');", False)
-                    mkform.RunScript(Me, "$('#RptProcedReq_txtUnits').focus();", True)
+                    genFun.RunScript(Me, "ShowError('Warning','Unit cannot be 0.00');", False)
+                    genFun.RunScript(Me, "$('#RptProcedReq_txtUnits').focus();", True)
                     Return
                 End If
                 If (CType(FooterContainer.FindControl("txtRate"), HtmlInputText).Value = "0.00") Then
-                    mkform.RunScript(Me, "ShowError('Warning','Rate cannot be 0.00');", False)
-                    mkform.RunScript(Me, "$('#RptProcedReq_txtRate').focus();", True)
+                    genFun.RunScript(Me, "ShowError('Warning','Rate cannot be 0.00');", False)
+                    genFun.RunScript(Me, "$('#RptProcedReq_txtRate').focus();", True)
                     Return
                 End If
 
                 If (Convert.ToDouble(CType(FooterContainer.FindControl("txtDiscPercentage"), HtmlInputText).Value) <> 0) And (Convert.ToDouble(CType(FooterContainer.FindControl("txtDiscAmount"), HtmlInputText).Value) <> 0) Then
                     If (CType(FooterContainer.FindControl("txtDiscAuthority"), HtmlInputText).Value = "") Then
-                        mkform.RunScript(Me, "ShowError('Warning','Please select discount authority');", False)
+                        genFun.RunScript(Me, "ShowError('Warning','Please select discount authority');", False)
                         CType(FooterContainer.FindControl("txtDiscAuthority"), HtmlInputText).Focus()
                         Exit Sub
                     Else
                         Dim DiscAuthority As String = CType(FooterContainer.FindControl("txtDiscAuthority"), HtmlInputText).Value
                         RptDataTable = PRocedureDAL.GetDiscAuthorityList(DiscAuthority)
                         If RptDataTable.Rows.Count <= 0 Then
-                            mkform.RunScript(Me, "ShowError('Warning','Invalid discount authority');", False)
-                            mkform.RunScript(Me, "$('#RptProcedReq_txtUnits').focus();", True)
+                            genFun.RunScript(Me, "ShowError('Warning','Invalid discount authority');", False)
+                            genFun.RunScript(Me, "$('#RptProcedReq_txtUnits').focus();", True)
                             Exit Sub
                         End If
                     End If
@@ -487,7 +487,7 @@ Public Class Casualty_CAProcedureBilling
                     newprosrow("BMC_CNT") = (totalRecordsLessOne).ToString().PadLeft(3, "0"c)
 
                 Else
-                    mkform.RunScript(Me, "ShowError('Warning','Procedure Already added');", False)
+                    genFun.RunScript(Me, "ShowError('Warning','Procedure Already added');", False)
                     CType(FooterContainernew.FindControl("TxtProcedurelist"), HtmlInputText).Focus()
                     Return
                 End If
@@ -530,7 +530,7 @@ Public Class Casualty_CAProcedureBilling
                     RptProcedReq.Controls(RptProcedReq.Controls.Count - 1).Controls(0).FindControl("TxtProcedurelist").Focus()
                     ViewState("Added") = "Y"
                 Else
-                    mkform.RunScript(Me, "ShowError('Warning','Cannot Add new item Because Its Already Billed');", False)
+                    genFun.RunScript(Me, "ShowError('Warning','Cannot Add new item Because Its Already Billed');", False)
                 End If
 
             ElseIf (CommandName = "EditRow") Then
@@ -586,7 +586,7 @@ Public Class Casualty_CAProcedureBilling
                                 CType(FooterContainerEditrow.FindControl("chkInsured"), CheckBox).Checked = True
                             Else
                                 CType(FooterContainerEditrow.FindControl("chkInsured"), CheckBox).Checked = False
-                                mkform.RunScript(Me, "disable_coper();", True)
+                                genFun.RunScript(Me, "disable_coper();", True)
                             End If
                             CType(FooterContainerEditrow.FindControl("hidFootItemSlno"), HtmlInputHidden).Value = DirectCast(RptProcedReq.Items(Counter).FindControl("hidItemSlno"), HtmlInputHidden).Value
 
@@ -675,7 +675,7 @@ Public Class Casualty_CAProcedureBilling
                 FooterContainer = Nothing
             End If
             If RptProcedReq.Items.Count = 0 Then
-                mkform.RunScript(Me, "patientinfo();", False)
+                genFun.RunScript(Me, "patientinfo();", False)
 
             End If
             Me.GetAmount()
