@@ -310,11 +310,11 @@ Public Class Casualty_CAProcedureBilling
             Dim dct_table As New DataTable
             Dim docsql As String = ""
             Dim doctor As String = ""
-            Dim procedureNAme As String = ""
+            Dim procedureName As String = ""
             Dim catCode As String
-            Dim PRocedureDAL As New Domain.CAProceduresBLL
+            Dim procedureBll As New Domain.CAProceduresBLL
             Dim RptDataTable As New DataTable
-            Dim PrevDiscAMount As String
+            Dim PrevDiscAmount As String
             Dim CommandName As String = e.CommandName
             Dim i As Integer = 0
             Dim j As Integer = 0
@@ -357,8 +357,8 @@ Public Class Casualty_CAProcedureBilling
                     CType(FooterContainer.FindControl("TxtProcedurelist"), HtmlInputText).Focus()
                     Return
                 End If
-                procedureNAme = CType(FooterContainer.FindControl("TxtProcedurelist"), HtmlInputText).Value
-                RptDataTable = PRocedureDAL.CA_GetProcedure(HttpContext.Current.Session("HoCode").ToString, Me.hidScheme.Value, procedureNAme)
+                procedureName = CType(FooterContainer.FindControl("TxtProcedurelist"), HtmlInputText).Value
+                RptDataTable = procedureBll.CA_GetProcedure(HttpContext.Current.Session("HoCode").ToString, Me.hidScheme.Value, procedureName)
                 If RptDataTable.Rows.Count <= 0 Then
                     genFun.RunScript(Me, "ShowError('Warning', 'Please select valid procedure');", True)
                     genFun.RunScript(Me, "$('#RptProcedReq_TxtProcedurelist').val('');", True)
@@ -413,7 +413,7 @@ Public Class Casualty_CAProcedureBilling
                         Exit Sub
                     Else
                         Dim DiscAuthority As String = CType(FooterContainer.FindControl("txtDiscAuthority"), HtmlInputText).Value
-                        RptDataTable = PRocedureDAL.GetDiscAuthorityList(DiscAuthority)
+                        RptDataTable = procedureBll.GetDiscAuthorityList(DiscAuthority)
                         If RptDataTable.Rows.Count <= 0 Then
                             genFun.RunScript(Me, "ShowError('Warning','Invalid discount authority');", False)
                             genFun.RunScript(Me, "$('#RptProcedReq_txtUnits').focus();", True)
