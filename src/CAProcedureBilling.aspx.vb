@@ -133,8 +133,8 @@ Public Class Casualty_CAProcedureBilling
             _genfun.RunScript(Me, "$('#CreditLimtMsg').html('');", False)
         Else
             Dim SettingsPageLoad As New HospitalSettingsDto
-            Dim settingsDal_pl As New Domain.SettingsBLL
-            SettingsPageLoad = settingsDal_pl.GetHospitalSettings
+            Dim settingsBll_pl As New Domain.SettingsBLL
+            SettingsPageLoad = settingsBll_pl.GetHospitalSettings
             decimalCount = Convert.ToDecimal(SettingsPageLoad.HospitalDecimal)
         End If
     End Sub
@@ -167,7 +167,7 @@ Public Class Casualty_CAProcedureBilling
 
     Private Sub FillRepeater(Optional ByVal ReqNo As String = "")
         Try
-            Dim prc_dal As New Domain.IPProcRequestBLL
+            Dim prc_bll As New Domain.IPProcRequestBLL
             Dim prctbl As DataTable
 
             prctbl = New DataTable
@@ -306,7 +306,7 @@ Public Class Casualty_CAProcedureBilling
             Dim genFun As New GenFunction
             Dim slno As Integer = 0
             Dim Insured As String
-            Dim dcr_dal As New Domain.CADoctorBLL
+            Dim dcr_bll As New Domain.CADoctorBLL
             Dim dct_table As New DataTable
             Dim docsql As String = ""
             Dim doctor As String = ""
@@ -386,7 +386,7 @@ Public Class Casualty_CAProcedureBilling
                     End If
                     docsql = docsql + " AND A.doc_status='Y'"
                 End If
-                dct_table = dcr_dal.GetDoctors(docsql)
+                dct_table = dcr_bll.GetDoctors(docsql)
                 If dct_table.Rows.Count <= 0 Then
                     genFun.RunScript(Me, "ShowError('Warning', 'Please select valid Doctor');", True)
                     genFun.RunScript(Me, "$('#RptProcedReq_txtDoctorlist').val('');", True)
@@ -759,7 +759,7 @@ Public Class Casualty_CAProcedureBilling
         Dim itembill As CAProcedureBillDetlsDto
         Dim genFun As New GenFunction
         Dim proced As New Cylaza.Mediware.CAS.Domain.CAProceduresBLL
-        Dim CA_dal As New Cylaza.Mediware.CAS.Domain.CAProcedureBillingBLL
+        Dim CA_bll As New Cylaza.Mediware.CAS.Domain.CAProcedureBillingBLL
         Dim formDate As Date
         Dim collBillprint As System.String
         Dim collBill As System.String = ""
@@ -772,7 +772,7 @@ Public Class Casualty_CAProcedureBilling
         Dim Msg As System.String = ""
         Dim ChkVal As Integer = 0
         Dim doctorsql As String = ""
-        Dim dcr_dal As New Cylaza.Mediware.CAS.Domain.CADoctorBLL
+        Dim dcr_bll As New Cylaza.Mediware.CAS.Domain.CADoctorBLL
         Dim dct_table As New DataTable
         Dim noseqno As String = ""
         Try
@@ -810,7 +810,7 @@ Public Class Casualty_CAProcedureBilling
                     End If
                     doctorsql = doctorsql + " AND A.doc_status='Y'"
                 End If
-                dct_table = dcr_dal.GetDoctors(doctorsql)
+                dct_table = dcr_bll.GetDoctors(doctorsql)
                 If dct_table.Rows.Count <= 0 Then
                     .RunScript(Me, "ShowError('Warning', 'Please select valid Doctor');", True)
                     .RunScript(Me, "$('#txtDoctor').val('');", True)
@@ -943,8 +943,8 @@ Public Class Casualty_CAProcedureBilling
                 If (HidCrLmtPntNo.Value <> "") AndAlso (NewDiscountAmount <> 0 Or NewDiscountAmountTemp <> 0 Or PrevDiscountAmountTemp <> 0 Or PreviousDiscountAmount <> 0) AndAlso (CreditLimtMsg.InnerHtml.Trim() <> "") Then
                     Dim DiscountResult As String = ""
                     Dim CurrentDate As String = ""
-                    Dim NsPatientBLL As New Cylaza.Mediware.CAS.SqlDataLayer.NSPatientSearchDAL
-                    DiscountResult = NsPatientBLL.PatientWiseDiscCheck(HidCrLmtPntNo.Value, PreviousDiscountAmount + NewDiscountAmountTemp, NewDiscountAmount + PrevDiscountAmountTemp)
+                    Dim NsPatientDAL As New Cylaza.Mediware.CAS.SqlDataLayer.NSPatientSearchDAL
+                    DiscountResult = NsPatientDAL.PatientWiseDiscCheck(HidCrLmtPntNo.Value, PreviousDiscountAmount + NewDiscountAmountTemp, NewDiscountAmount + PrevDiscountAmountTemp)
                     If DiscountResult = "-1" Then
                         .RunScript(Me, "ShowError('Warning', 'Discount Limit has Already Reached for the Patient');", True)
                         Exit Sub
@@ -959,18 +959,18 @@ Public Class Casualty_CAProcedureBilling
                     End If
 
                     If (hidRPNO.Value = "" And hidRPSLNO.Value = "") Then
-                        Msg = CA_dal.SaveProcedureBill(Procedurebill, AllItems, Me.HidCrLmtPntNo.Value)
+                        Msg = CA_bll.SaveProcedureBill(Procedurebill, AllItems, Me.HidCrLmtPntNo.Value)
                     ElseIf (hidRPNO.Value <> "" And hidRPSLNO.Value <> "") Then 'update procedure bill here hidRPNO,hidRPSLNO
 
-                        Msg = CA_dal.UpdateProcedureBill(Procedurebill, AllItems, hidRPNO.Value, hidRPSLNO.Value, Me.HidCrLmtPntNo.Value)
+                        Msg = CA_bll.UpdateProcedureBill(Procedurebill, AllItems, hidRPNO.Value, hidRPSLNO.Value, Me.HidCrLmtPntNo.Value)
                         hidRPNO.Value = ""
                         hidRPSLNO.Value = ""
                     End If
                 ElseIf (hidRPNO.Value = "" And hidRPSLNO.Value = "") Then
-                    Msg = CA_dal.SaveProcedureBill(Procedurebill, AllItems, "")
+                    Msg = CA_bll.SaveProcedureBill(Procedurebill, AllItems, "")
                 ElseIf (hidRPNO.Value <> "" And hidRPSLNO.Value <> "") Then 'update procedure bill here hidRPNO,hidRPSLNO
 
-                    Msg = CA_dal.UpdateProcedureBill(Procedurebill, AllItems, hidRPNO.Value, hidRPSLNO.Value, "")
+                    Msg = CA_bll.UpdateProcedureBill(Procedurebill, AllItems, hidRPNO.Value, hidRPSLNO.Value, "")
                     hidRPNO.Value = ""
                     hidRPSLNO.Value = ""
                 End If
@@ -1014,13 +1014,13 @@ Public Class Casualty_CAProcedureBilling
     Protected Sub btSave_ServerClick(sender As Object, e As EventArgs) Handles btSave.Click
 
 
-        Dim patblDAL As New Cylaza.Mediware.CAS.Domain.PatientBLL
+        Dim patblBLL As New Cylaza.Mediware.CAS.Domain.PatientBLL
         Dim regno As String = ""
-        Dim regDAL As New Domain.RegistrationBLL
+        Dim regBLL As New Domain.RegistrationBLL
         Dim exist As String = ""
 
         If (txtPatientID.Value <> "") Then
-            exist = regDAL.CheckValidOpNumber(New Cylaza.Mediware.CAS.Domain.PatientBLL().PatientNumberConvert(txtPatientID.Value.Trim()))
+            exist = regBLL.CheckValidOpNumber(New Cylaza.Mediware.CAS.Domain.PatientBLL().PatientNumberConvert(txtPatientID.Value.Trim()))
             If exist = "False" Or exist = "0" Then
                 _genfun.RunScript(Me, "ShowError('Warning','No such patient.');", False)
                 _genfun.RunScript(Me, "$('#txtPatientID').focus();", True)
@@ -1082,14 +1082,14 @@ Public Class Casualty_CAProcedureBilling
     End Function
 
     Private Sub Show_PatientsBills()
-        Dim bdal As New Cylaza.Mediware.CAS.Domain.CAProceduresBLL
+        Dim billsBll As New Cylaza.Mediware.CAS.Domain.CAProceduresBLL
         Dim dtblist As New DataTable
         Dim _genfun As New GenFunction
         Dim billDate As Date
         If txtDate.Value <> "" Then
             Try
                 _genfun.ConvertToDate(txtDate.Value, billDate, "dd/MM/yyyy")
-                dtblist = bdal.GetPatientsBills(Session("CACounterCode"), txtId.Value, billDate, txtBillno.Value)
+                dtblist = billsBll.GetPatientsBills(Session("CACounterCode"), txtId.Value, billDate, txtBillno.Value)
                 If dtblist.Rows.Count > 0 Then
                     rptBills.DataSource = dtblist
                     btnDelete.Enabled = True
@@ -1108,7 +1108,7 @@ Public Class Casualty_CAProcedureBilling
     End Sub
 
     Private Sub Load_PatientsBills()
-        Dim bdal As New Cylaza.Mediware.CAS.Domain.CAProceduresBLL
+        Dim billsBll As New Cylaza.Mediware.CAS.Domain.CAProceduresBLL
         Dim dtPatBillMaster As New DataTable
         Dim dtPatbillDetails As New DataTable
         Dim dtHistory As New DataTable
@@ -1120,8 +1120,8 @@ Public Class Casualty_CAProcedureBilling
         itemSlno = 0
 
         Try
-            dtPatBillMaster = bdal.GetPatientBillMaster(hidBillSlno.Value)
-            dtPatbillDetails = bdal.GetPatientBillDetails(hidBillSlno.Value)
+            dtPatBillMaster = billsBll.GetPatientBillMaster(hidBillSlno.Value)
+            dtPatbillDetails = billsBll.GetPatientBillDetails(hidBillSlno.Value)
 
             If dtPatBillMaster.Rows.Count > 0 Then
                 hidScheme.Value = dtPatBillMaster.Rows(0)("sc_code").ToString()
@@ -1211,7 +1211,7 @@ Public Class Casualty_CAProcedureBilling
     End Sub
 
     Private Sub CancelBills()
-        Dim billDal As New Cylaza.Mediware.CAS.Domain.CAProcedureBillingBLL
+        Dim billBll As New Cylaza.Mediware.CAS.Domain.CAProcedureBillingBLL
         Dim billDetDt As New DataTable
         Dim billList As New DataTable
         Dim genFun As New GenFunction
@@ -1285,7 +1285,7 @@ Public Class Casualty_CAProcedureBilling
                 If billDetDt.Rows(0)("RPC_CACR") = "O" Then
                     genFun.ConvertToDate(hidBillDate.Value, formDate, "dd/MM/yyyy")
                     noseqno = proced.CA_GetVisitNo(txtPatientID.Value, formDate)
-                    isBilled = billDal.GetVisitDetail(noseqno)
+                    isBilled = billBll.GetVisitDetail(noseqno)
                     If isBilled Then
                         genFun.RunScript(Me, "ShowError('Warning','Already Billed!.');", False)
                         Exit Sub
@@ -1294,7 +1294,7 @@ Public Class Casualty_CAProcedureBilling
             End If
 
             If Session("CACounterCode") <> "" Then
-                isDayCloseDone = billDal.CheckDayClose(Session("CACounterCode"), hidBillSlno.Value)
+                isDayCloseDone = billBll.CheckDayClose(Session("CACounterCode"), hidBillSlno.Value)
                 If isDayCloseDone Then
                     genFun.RunScript(Me, "ShowError('Warning','Deletion not possible!. Dayclose done.');", False)
                     Exit Sub
@@ -1317,8 +1317,8 @@ Public Class Casualty_CAProcedureBilling
                 Next
             End If
 
-            lastBookingDate = billDal.GetPostedDate()
-            isFAPosted = billDal.GetFAParamValue()
+            lastBookingDate = billBll.GetPostedDate()
+            isFAPosted = billBll.GetFAParamValue()
             genFun.ConvertToDate(lastBookingDate, curSysdate, "dd/MM/yyyy")
             'Check whether posted to FA or not the value of FA Prm and date
             If isFAPosted = True Then
@@ -1351,7 +1351,7 @@ Public Class Casualty_CAProcedureBilling
                 procedureBill.RPN_GROAMT = CType(lblNetAmt.InnerText, System.Decimal) 'Gross In Bill master Before refund
             End If
 
-            If billDal.CancelBills(procedureBill) = True Then
+            If billBll.CancelBills(procedureBill) = True Then
 
                 genFun.RunScript(Me, "ShowError('Info','Bill Cancelled');", False)
                 genFun.RunScript(Me, "$('#lblCancelled').show();", False)
